@@ -1,0 +1,62 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pModules As System.Windows.Forms.Panel
+    Friend WithEvents rbPTD As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPTJ As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPTT As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPTH As System.Windows.Forms.RadioButton
+    Friend WithEvents tt As System.Windows.Forms.ToolTip
+    Friend WithEvents bViewOutput As System.Windows.Forms.Button
+    Friend WithEvents bEmpty As System.Windows.Forms.Button
+    Friend WithEvents bRemove As System.Windows.Forms.Button
+    Friend WithEvents bOpen As System.Windows.Forms.Button
+    Friend WithEvents tlvPTD As TSSFL.UIControl.TListView
+    Friend WithEvents chFN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSize As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chPages As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSelected As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chResult As System.Windows.Forms.ColumnHeader
+    Friend WithEvents pPTD As System.Windows.Forms.Panel
+    Friend WithEvents rbWord As System.Windows.Forms.RadioButton
+    Friend WithEvents rbRTF As System.Windows.Forms.RadioButton
+    Friend WithEvents gbPath As System.Windows.Forms.GroupBox
+    Friend WithEvents llOpen As System.Windows.Forms.LinkLabel
+    Friend WithEvents llSelPath As System.Windows.Forms.LinkLabel
+    Friend WithEvents tbPath As System.Windows.Forms.TextBox
+    Friend WithEvents rbCustomize As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSame As System.Windows.Forms.RadioButton
+    Friend WithEvents bDo As System.Windows.Forms.Button
+    Friend WithEvents bOpt As System.Windows.Forms.Button
+    Friend WithEvents bLicense As System.Windows.Forms.Button
+    Friend WithEvents bHelp As System.Windows.Forms.Button
+    Friend WithEvents bLang As System.Windows.Forms.Button
+    Friend WithEvents il As System.Windows.Forms.ImageList
+    Friend WithEvents lOutType As System.Windows.Forms.Label
+    Friend WithEvents cmsLicense As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiLBuy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLInput As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLRetrieve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsHelp As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiCLI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHVT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSupport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHHome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHPH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHTSSI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHTrans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHLatest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHRecommend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHFB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHTwitter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHAbout As System.Windows.Forms.ToolStripMenuItem
+
+End Class
