@@ -150,19 +150,28 @@ Partial Public Class Main
     Private Sub ConvertThread(ByVal o As Object)
         Dim p As List(Of String) = CType(o, List(Of String))
         Dim item As ListViewItem = tlvPTD.Items.Item(CInt(p.Item(5)))
+        Dim ok As Boolean
         Try
             p2w.ConvertToWord(p.Item(0), p.Item(1), p.Item(2), p.Item(3), p.Item(4))
-            item.SubItems(4).Text = Path.GetFileName(p.Item(1))
-            item.SubItems(3).Tag = ""
-            item.SubItems(4).Tag = p.Item(1)
-            item.SubItems(4).ForeColor = Color.Blue
-            _oneSuccess = True
+            ok = True
         Catch ex As Exception
-            item.SubItems(4).Text = SelfService.GetWord("error")
-            item.SubItems(3).Tag = "error"
-            item.SubItems(4).ForeColor = Color.Red
-            item.SubItems(4).Tag = Nothing
         End Try
+        ' The row is updated on the form's thread: under Mono a row set from this thread was seen
+        ' to fail while the form repainted the list.
+        Invoke(Sub()
+                   If ok Then
+                       item.SubItems(4).Text = Path.GetFileName(p.Item(1))
+                       item.SubItems(3).Tag = ""
+                       item.SubItems(4).Tag = p.Item(1)
+                       item.SubItems(4).ForeColor = Color.Blue
+                       _oneSuccess = True
+                   Else
+                       item.SubItems(4).Text = SelfService.GetWord("error")
+                       item.SubItems(3).Tag = "error"
+                       item.SubItems(4).ForeColor = Color.Red
+                       item.SubItems(4).Tag = Nothing
+                   End If
+               End Sub)
         ' Reached on success and on failure alike, because every exception is caught above. If
         ' this were skipped, _count would never reach zero and the wait loop in ConvertPTD would
         ' never end.

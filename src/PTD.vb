@@ -180,10 +180,10 @@ Public Class PTD
         Else : On Error Resume Next
         End If
         ' When the form runs past the right edge of the primary working area, Main moves to x=27
-        ' and this form is placed 11 pixels right of Main.bPTD.
+        ' and this form is placed 11 pixels right of Main.rbPTD.
         If (Me.Left + Me.Width) > Screen.PrimaryScreen.WorkingArea.Width Then
             Main.Left = 27
-            Me.Left = Main.Left + Main.bPTD.Left + Main.bPTD.Width + 11
+            Me.Left = Main.Left + Main.rbPTD.Left + Main.rbPTD.Width + 11
         End If
     End Sub
     Private Sub Me_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -13,9 +13,9 @@ Partial Public Class PTH
         'Reset window position
         If Me.Left + Me.Width > Screen.PrimaryScreen.WorkingArea.Width Then
             ' If the form runs past the right edge of the primary screen, Main is moved to 27 and
-            ' this form is placed 11 px to the right of Main.bPTH.
+            ' this form is placed 11 px to the right of Main.rbPTH.
             Main.Left = 27
-            Me.Left = Main.Left + Main.bPTH.Left + Main.bPTH.Width + 11
+            Me.Left = Main.Left + Main.rbPTH.Left + Main.rbPTH.Width + 11
         End If
     End Sub
 

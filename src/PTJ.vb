@@ -941,7 +941,7 @@ NextFile:
         ' x = 27 and this window is placed just right of its bPTJ button.
         If Me.Left + Me.Width > Screen.PrimaryScreen.WorkingArea.Width Then
             Main.Left = 27
-            Me.Left = Main.Left + Main.bPTJ.Left + Main.bPTJ.Width + 11
+            Me.Left = Main.Left + Main.rbPTJ.Left + Main.rbPTJ.Width + 11
         End If
     End Sub
     Private Sub llHF_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llHF.LinkClicked

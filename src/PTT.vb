@@ -614,10 +614,10 @@ nextfile:
     If Not startPath Like "*Debug" Then On Error Resume Next
 
     ' When this form runs past the primary screen's working width, Main moves to x = 27 and this
-    ' form is placed 11 pixels right of Main.bPTT.
+    ' form is placed 11 pixels right of Main.rbPTT.
     If Me.Left + Me.Width > Screen.PrimaryScreen.WorkingArea.Width Then
       Main.Left = 27
-      Me.Left = Main.Left + Main.bPTT.Left + Main.bPTT.Width + 11
+      Me.Left = Main.Left + Main.rbPTT.Left + Main.rbPTT.Width + 11
     End If
   End Sub
 
