@@ -7,7 +7,7 @@ Imports EasyConverterLib
 ''' </summary>
 Public Module Declarer
 
-    Public startPath As String = Application.StartupPath
+    Public startPath As String = IO.Path.GetDirectoryName(GetType(Declarer).Assembly.Location)
     ''' <summary>An empty licence type means a trial copy.</summary>
     Public licenseType As String = String.Empty
     Public licUser As String = String.Empty
