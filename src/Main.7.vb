@@ -355,10 +355,12 @@ Partial Public Class Main
                     Case rbTGA.Checked : codeOption = 7
                 End Select
                 Try
+                    ' The steps below read and write images through GDI+, which takes a path as it
+                    ' stands, so their paths are joined with the system's separator.
                     Dim c As My.MySettings = My.Settings
                     Dim pdfId As Integer = SelfService.OpenPDF(lvi.ToolTipText, pwd)
                     ' A resolution below 2 is unset and gives 110; colour "W" is 8 bits, any other 24.
-                    SelfService.ExportIMG(pdfId, fo & "\ptjtmp", "", codeOption, CInt(IIf(c.resolution < 2, 110, c.resolution)), CInt(IIf(c.color = "W", 8, 24)), CInt(fn), CInt(tn), 0)
+                    SelfService.ExportIMG(pdfId, Path.Combine(fo, "ptjtmp"), "", codeOption, CInt(IIf(c.resolution < 2, 110, c.resolution)), CInt(IIf(c.color = "W", 8, 24)), CInt(fn), CInt(tn), 0)
                     SelfService.ClosePDF(pdfId)
                     Dim divider As String
                     Dim position As TSSFL.Utility.TImage.WatermarkPosition
@@ -375,12 +377,12 @@ Partial Public Class Main
                                     Try
                                         ' Each step writes into a subfolder of ptjtmp, which then
                                         ' replaces the originals.
-                                        Dim d As New DirectoryInfo(fo & "\ptjtmp")
-                                        FileIO.FileSystem.CreateDirectory(d.FullName & "\headertmp")
+                                        Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
+                                        FileIO.FileSystem.CreateDirectory(Path.Combine(d.FullName, "headertmp"))
                                         For Each fi As FileInfo In d.GetFiles()
-                                            TImage.AddWatermarkText(fi.FullName, d.FullName & "\headertmp\" & fi.Name, imgFormat, .header_text, .header_fn, .header_fs, .header_bold, .header_italic, .header_under, position, System.Drawing.Color.FromArgb(c.header_color), 255 - c.header_trans * 2.55)
+                                            TImage.AddWatermarkText(fi.FullName, Path.Combine(d.FullName, "headertmp", fi.Name), imgFormat, .header_text, .header_fn, .header_fs, .header_bold, .header_italic, .header_under, position, System.Drawing.Color.FromArgb(c.header_color), 255 - c.header_trans * 2.55)
                                         Next
-                                        FileIO.FileSystem.MoveDirectory(d.FullName & "\headertmp", d.FullName, True)
+                                        FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "headertmp"), d.FullName, True)
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -392,12 +394,12 @@ Partial Public Class Main
                                         Case "R" : position = TSSFL.Utility.TImage.WatermarkPosition.DownRight
                                     End Select
                                     Try
-                                        Dim d As New DirectoryInfo(fo & "\ptjtmp")
-                                        FileIO.FileSystem.CreateDirectory(d.FullName & "\footertmp")
+                                        Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
+                                        FileIO.FileSystem.CreateDirectory(Path.Combine(d.FullName, "footertmp"))
                                         For Each fi As FileInfo In d.GetFiles()
-                                            TImage.AddWatermarkText(fi.FullName, d.FullName & "\footertmp\" & fi.Name, imgFormat, .footer_text, .footer_fn, .footer_fs, .footer_bold, .footer_italic, .footer_under, position, System.Drawing.Color.FromArgb(c.footer_color), 255 - c.footer_trans * 2.55)
+                                            TImage.AddWatermarkText(fi.FullName, Path.Combine(d.FullName, "footertmp", fi.Name), imgFormat, .footer_text, .footer_fn, .footer_fs, .footer_bold, .footer_italic, .footer_under, position, System.Drawing.Color.FromArgb(c.footer_color), 255 - c.footer_trans * 2.55)
                                         Next
-                                        FileIO.FileSystem.MoveDirectory(d.FullName & "\footertmp", d.FullName, True)
+                                        FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "footertmp"), d.FullName, True)
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -409,12 +411,12 @@ Partial Public Class Main
                         Dim degree As Integer = c.rotate
                         If c.direction <> "R" Then degree = -degree
                         Try
-                            Dim d As New DirectoryInfo(fo & "\ptjtmp")
-                            FileIO.FileSystem.CreateDirectory(d.FullName & "\rotatetmp")
+                            Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
+                            FileIO.FileSystem.CreateDirectory(Path.Combine(d.FullName, "rotatetmp"))
                             For Each fi As FileInfo In d.GetFiles()
-                                Rotate(System.Drawing.Image.FromFile(fi.FullName), degree).Save(d.FullName & "\rotatetmp\" & fi.Name, imgFormat)
+                                Rotate(System.Drawing.Image.FromFile(fi.FullName), degree).Save(Path.Combine(d.FullName, "rotatetmp", fi.Name), imgFormat)
                             Next
-                            FileIO.FileSystem.MoveDirectory(d.FullName & "\rotatetmp", d.FullName, True)
+                            FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "rotatetmp"), d.FullName, True)
                         Catch ex As Exception
                         End Try
                     End If
@@ -422,40 +424,40 @@ Partial Public Class Main
                     If licenseType.Length < 1 Then
                         If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
                             Try
-                                Dim d As New DirectoryInfo(fo & "\ptjtmp")
-                                FileIO.FileSystem.CreateDirectory(d.FullName & "\watertmp")
+                                Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
+                                FileIO.FileSystem.CreateDirectory(Path.Combine(d.FullName, "watertmp"))
                                 For Each fi As FileInfo In d.GetFiles()
-                                    TImage.AddWatermarkText(fi.FullName, d.FullName & "\watertmp\" & fi.Name, imgFormat, "Converted by PDF to X" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.FullScreen, Color.Red, 99)
+                                    TImage.AddWatermarkText(fi.FullName, Path.Combine(d.FullName, "watertmp", fi.Name), imgFormat, "Converted by PDF to X" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.FullScreen, Color.Red, 99)
                                 Next
-                                FileIO.FileSystem.MoveDirectory(d.FullName & "\watertmp", d.FullName, True)
+                                FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "watertmp"), d.FullName, True)
                             Catch ex As Exception
                             End Try
                         End If
                     End If
                     If rbGIF.Checked Then
                         Try
-                            Dim d As New DirectoryInfo(fo & "\ptjtmp")
+                            Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
                             For Each fi As FileInfo In d.GetFiles()
                                 Dim gif As System.Drawing.Image = System.Drawing.Image.FromFile(fi.FullName)
-                                gif.Save(fi.DirectoryName & "\" & fi.Name.ToLower.Replace(".jpg", ".gif"), System.Drawing.Imaging.ImageFormat.Gif)
+                                gif.Save(Path.Combine(fi.DirectoryName, fi.Name.ToLower.Replace(".jpg", ".gif")), System.Drawing.Imaging.ImageFormat.Gif)
                                 gif.Dispose()
                             Next
-                            Kill(d.FullName & "\*.jpg")
+                            Kill(Path.Combine(d.FullName, "*.jpg"))
                         Catch ex As Exception
                         End Try
                     End If
 
                     ' One page gives "name.ext"; more give "name<page>.ext", e.g. 12.jpg from
                     ' Report.pdf becomes report12.jpg.
-                    For Each fi As FileInfo In New DirectoryInfo(fo & "\ptjtmp").GetFiles
+                    For Each fi As FileInfo In New DirectoryInfo(Path.Combine(fo, "ptjtmp")).GetFiles
                         If CInt(tn) - CInt(fn) = 0 Then
-                            Rename(fi.FullName, fi.DirectoryName & "\" & lvi.Text.ToLower.Replace(".pdf", fi.Extension))
+                            Rename(fi.FullName, Path.Combine(fi.DirectoryName, lvi.Text.ToLower.Replace(".pdf", fi.Extension)))
                         Else
-                            Rename(fi.FullName, fi.DirectoryName & "\" & lvi.Text.ToLower.Replace(".pdf", "") & CInt(fi.Name.Substring(0, fi.Name.Length - 4)) & fi.Extension)
+                            Rename(fi.FullName, Path.Combine(fi.DirectoryName, lvi.Text.ToLower.Replace(".pdf", "") & CInt(fi.Name.Substring(0, fi.Name.Length - 4)) & fi.Extension))
                         End If
                     Next
 
-                    FileIO.FileSystem.MoveDirectory(fo & "\ptjtmp", fo, True)
+                    FileIO.FileSystem.MoveDirectory(Path.Combine(fo, "ptjtmp"), fo, True)
                     lvi.SubItems(4).Text = New DirectoryInfo(fo).Name
                     lvi.SubItems(3).Tag = ""
                     lvi.SubItems(4).Tag = fo

@@ -157,7 +157,7 @@ Public Module SelfService
                 bmp.Dispose()
                 bmp = grey
             End If
-            Dim file As String = folder & "\" & prefix & p.ToString & "." & exts(code)
+            Dim file As String = Path.Combine(folder, prefix & p.ToString & "." & exts(code))
             Select Case code
                 Case 6 : SavePcx(bmp, file)
                 Case 7 : SaveTga(bmp, file)

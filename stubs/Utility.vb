@@ -75,7 +75,7 @@ Namespace TSSFL.Utility
                     Case WatermarkPosition.FullScreen : y = (bmp.Height - size.Height) / 2
                     Case Else : y = bmp.Height - size.Height - margin
                 End Select
-                g.DrawString(text, font, brush, x, y)
+                g.DrawString(text.Replace(vbCr, ""), font, brush, x, y)
                 font.Dispose()
             End Using
             bmp.Save(dst, format)

@@ -135,6 +135,13 @@ Public Module Gui
         Return file
     End Function
 
+    ''' <summary>A copy of the PDF that needs the user password to open (qpdf, AES-256).</summary>
+    Public Function Encrypt(ByVal pdf As String, ByVal password As String) As String
+        Dim locked As String = pdf.Replace(".pdf", "-locked.pdf")
+        Process.Start("qpdf", "--encrypt " & password & " owner 256 -- """ & pdf & """ """ & locked & """").WaitForExit()
+        Return locked
+    End Function
+
     ''' <summary>The files and addresses the program handed to the opener stand-in so far.</summary>
     Public Function Opened() As String()
         Dim log As String = Path.Combine(Work, "opened.log")
