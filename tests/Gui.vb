@@ -94,20 +94,28 @@ Public Module Gui
                End Sub)
     End Sub
 
+    ''' <summary>Clicks the button once the current handler has returned, so that a window it opens can be answered too.</summary>
+    Public Sub Click(ByVal button As Button)
+        button.BeginInvoke(New Action(AddressOf button.PerformClick))
+    End Sub
+
+    ''' <summary>The control of the form, at any depth, by name.</summary>
+    Public Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return CType(form.Controls.Find(name, True).Single, T)
+    End Function
+
     Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
     End Function
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
         If _answers.Count = 0 Then Exit Sub
-        For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Modal Then
-                Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Seen.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
-                _answers.Dequeue()(f)
-                Exit For
-            End If
-        Next
+        ' The newest modal window is the one on top.
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Visible AndAlso w.Modal)
+        If f Is Nothing Then Exit Sub
+        Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Seen.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
+        _answers.Dequeue()(f)
     End Sub
 
     ''' <summary>Fails when a queued answer found no window, and drops what is left.</summary>
