@@ -4,7 +4,6 @@ Public Class DialogTests
     Public Sub OptionsSavesWhatItsControlsAreSetTo()
         Dim sound As String = Path.Combine(Work, "done.wav")
         Run(Sub()
-                My.Settings.Reset()
                 Answer(Sub(f)
                            Assert.Equal(1, Find(Of TabControl)(f, "tc").SelectedIndex)
                            Find(Of TextBox)(f, "tbSound").Text = sound
@@ -28,7 +27,7 @@ Public Class DialogTests
                        End Sub)
                 MainWindow.bOpt.PerformClick()
                 AssertAllAnswered()
-                My.Settings.Reset()
+                My.Settings.play_sound = ""
             End Sub)
     End Sub
 
@@ -36,7 +35,6 @@ Public Class DialogTests
     Public Sub HeaderFooterSavesBothParts()
         Dim font As New Font("Arial", 16, FontStyle.Bold Or FontStyle.Underline)
         Run(Sub()
-                My.Settings.Reset()
                 Answer(Sub(f)
                            Find(Of CheckBox)(f, "cbHeader").Checked = True
                            Find(Of TextBox)(f, "tbHeader").Text = "Top words"
@@ -57,7 +55,8 @@ Public Class DialogTests
                     Assert.Equal({16, 40}, { .footer_fs, .footer_trans})
                     Assert.True(.footer_bold AndAlso .footer_under AndAlso Not .footer_italic AndAlso Not .header_bold)
                 End With
-                My.Settings.Reset()
+                My.Settings.use_header = False
+                My.Settings.use_footer = False
             End Sub)
     End Sub
 

@@ -150,10 +150,14 @@ Public Module Gui
         Return locked
     End Function
 
-    ''' <summary>The files and addresses the program handed to the opener stand-in so far.</summary>
-    Public Function Opened() As String()
+    ''' <summary>True once the program has handed the file or address to the opener stand-in (it runs apart, so this waits a little).</summary>
+    Public Function Opened(ByVal target As String) As Boolean
         Dim log As String = Path.Combine(Work, "opened.log")
-        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log), New String() {})
+        For i As Integer = 1 To 50
+            If IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Contains(target) Then Return True
+            Thread.Sleep(100)
+        Next
+        Return False
     End Function
 
 End Module
