@@ -119,6 +119,8 @@ Partial Public Class Main
                 If InStrings(ActiveControl.Name, "tbPath", "cb", "cbPTJPages", "nudRes", "nudDegree") Then Exit Sub
                 bRemove.PerformClick()
             Case Keys.F5 : bDo.PerformClick()
+            ' Windows raises HelpRequested for F1 by itself; Mono's Windows Forms does not.
+            Case Keys.F1 : If Type.GetType("Mono.Runtime") IsNot Nothing Then OnHelpRequested(New HelpEventArgs(MousePosition))
         End Select
         If e.Control Then
             Select Case e.KeyCode

@@ -15,6 +15,8 @@ Public Module Gui
 
     Private ReadOnly _answers As New Queue(Of Action(Of Form))
     Private _pump As Form
+    ''' <summary>The first failure of an answer, thrown by AssertAllAnswered.</summary>
+    Private _failure As ExceptionDispatchInfo
     ''' <summary>The text of every modal window answered, in order.</summary>
     Public ReadOnly Seen As New List(Of String)
     ''' <summary>The folder that tests write into; the opener's log and the settings live there.</summary>
@@ -115,13 +117,22 @@ Public Module Gui
         If f Is Nothing Then Exit Sub
         Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Seen.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
-        _answers.Dequeue()(f)
+        Try
+            _answers.Dequeue()(f)
+        Catch ex As Exception
+            ' Closes the window so that the test goes on, and fails it in AssertAllAnswered.
+            _failure = If(_failure, ExceptionDispatchInfo.Capture(ex))
+            f.DialogResult = DialogResult.Cancel
+        End Try
     End Sub
 
-    ''' <summary>Fails when a queued answer found no window, and drops what is left.</summary>
+    ''' <summary>Fails when an answer failed or found no window, and drops what is left.</summary>
     Public Sub AssertAllAnswered()
         Dim left As Integer = _answers.Count
+        Dim failure As ExceptionDispatchInfo = _failure
         _answers.Clear()
+        _failure = Nothing
+        If failure IsNot Nothing Then failure.Throw()
         Assert.True(left = 0, left & " answers left; windows seen: " & String.Join(" | ", Seen))
     End Sub
 

@@ -70,6 +70,31 @@ Public Class PtdTests
     End Sub
 
     <Fact>
+    Public Sub ListActionsSortRemoveOpenAndEmpty()
+        Dim small As String = MakePdf("ptd5/b small.pdf", "x")
+        Dim large As String = MakePdf("ptd5/a large.pdf", String.Join(ChrW(10), Enumerable.Repeat("many words on many lines", 40)), "more", "and more")
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Run(Sub()
+                Fresh()
+                MainWindow.AddFiles("PTDJ", {small, large})
+                MainWindow.GetType().GetMethod("tlv_ColumnClick", flags).Invoke(MainWindow, {MainWindow.tlvPTD, New ColumnClickEventArgs(1)})
+                Assert.EndsWith(" ▼", MainWindow.tlvPTD.Columns(1).Text)
+                Assert.Equal("a large.pdf", MainWindow.tlvPTD.Items(0).Text)
+                MainWindow.GetType().GetMethod("tlv_ColumnClick", flags).Invoke(MainWindow, {MainWindow.tlvPTD, New ColumnClickEventArgs(1)})
+                Assert.EndsWith(" ▲", MainWindow.tlvPTD.Columns(1).Text)
+                Assert.Equal("b small.pdf", MainWindow.tlvPTD.Items(0).Text)
+                MainWindow.tlvPTD.SelectedItems.Clear()
+                MainWindow.tlvPTD.Items(0).Selected = True
+                MainWindow.bOpenPDF.PerformClick()
+                MainWindow.bRemove.PerformClick()
+                Assert.Equal({"a large.pdf"}, MainWindow.tlvPTD.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                MainWindow.bEmpty.PerformClick()
+                Assert.Empty(MainWindow.tlvPTD.Items)
+            End Sub)
+        Assert.True(Opened(small))
+    End Sub
+
+    <Fact>
     Public Sub CheckPagesRangeRules()
         Run(Sub()
                 Assert.True(CheckPagesRange("All", 3))

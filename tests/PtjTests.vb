@@ -35,7 +35,11 @@ Public Class PtjTests
                 Convert(pdf)
                 Assert.Equal("ptj", MainWindow.tlvPTJ.Items(0).SubItems(4).Text)
                 Assert.Equal(Path.Combine(Work, "ptj"), MainWindow.tlvPTJ.Items(0).SubItems(4).Tag)
+                MainWindow.tlvPTJ.SelectedItems.Clear()
+                MainWindow.tlvPTJ.Items(0).Selected = True
+                MainWindow.bPTJOpenResult.PerformClick()
             End Sub)
+        Assert.True(Opened(Path.Combine(Work, "ptj")))
         Assert.Equal({"a.pdf", "a1.jpg", "a2.jpg", "a3.jpg"}, Directory.GetFiles(Path.Combine(Work, "ptj")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         Using img As New Bitmap(Path.Combine(Work, "ptj", "a2.jpg"))
             Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg.Guid, img.RawFormat.Guid)

@@ -18,6 +18,30 @@ Public Class StartTests
                 Assert.True(MainWindow.pPTT.Visible)
                 Assert.False(MainWindow.pPTD.Visible)
                 MainWindow.rbPTD.Checked = True
+                ' The saved key is checked in the background; tBg then shows the trial in the title.
+                Dim wait As Stopwatch = Stopwatch.StartNew
+                Do Until MainWindow.Text.Contains(word("trial_version")) OrElse wait.ElapsedMilliseconds > 5000
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+                Assert.True(verifiedKey)
+                Assert.Equal("PDF to X - " & word("trial_version"), MainWindow.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheModuleUsedLastIsRestored()
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Run(Sub()
+                MainWindow.rbPTH.Checked = True
+                MainWindow.GetType().GetMethod("Me_FormClosed", flags).Invoke(MainWindow, {MainWindow, New FormClosedEventArgs(CloseReason.UserClosing)})
+                My.Settings.Reload()
+                Assert.Equal("PTH", My.Settings.last_module)
+                MainWindow.rbPTD.Checked = True
+                MainWindow.GetType().GetMethod("LoadSettings", flags).Invoke(MainWindow, Nothing)
+                Assert.True(MainWindow.rbPTH.Checked)
+                Assert.True(MainWindow.pPTH.Visible)
+                MainWindow.rbPTD.Checked = True
             End Sub)
     End Sub
 
