@@ -65,7 +65,7 @@ Public Module SelfService
         DisplayLicense(Main)
     End Sub
 
-    ''' <summary>Opens the order page of the current language. Every caller's form opens it the same way.</summary>
+    ''' <summary>Opens the order page of the current language; the flag of the callers' form changes nothing here.</summary>
     Public Sub Purchase(Optional ByVal direct As Boolean = False)
         Select Case My.Settings.lang
             Case "de" : OpenRes(My.Settings.u_order_clean_de)
