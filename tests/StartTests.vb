@@ -45,4 +45,15 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SettingsKeepTheirDefaultsThroughASave()
+        Run(Sub()
+                My.Settings.Save()
+                My.Settings.Reload()
+                For Each name As String In {"lang", "u_home_clean", "u_help_fr", "header_trans"}
+                    Assert.Equal(CStr(My.Settings.Properties(name).DefaultValue), CStr(My.Settings(name)))
+                Next
+            End Sub)
+    End Sub
+
 End Class
