@@ -7,6 +7,10 @@ Public Class Options
     Private Sub Me_Load(sender As Object, e As EventArgs) Handles Me.Load
         If Not startPath Like "*Debug" Then On Error Resume Next
         LoadLangText()
+        ' Mono's TabControl, set while the dialog was hidden, moves only its header: only the page of the selected tab is shown.
+        For Each tp As TabPage In tc.TabPages
+            If tp Is tc.SelectedTab Then tp.Show() Else tp.Hide()
+        Next
         tbSound.Text = My.Settings.play_sound
         ' Values below 2 are unset and show 110; other angles than the four are free angles.
         If My.Settings.resolution < 2 Then nudRes.Value = 110 Else nudRes.Value = My.Settings.resolution

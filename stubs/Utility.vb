@@ -88,7 +88,8 @@ Namespace TSSFL.Utility
             Dim w As Integer = CInt(Math.Round(Math.Abs(image.Width * Math.Cos(rad)) + Math.Abs(image.Height * Math.Sin(rad))))
             Dim h As Integer = CInt(Math.Round(Math.Abs(image.Width * Math.Sin(rad)) + Math.Abs(image.Height * Math.Cos(rad))))
             Dim bmp As New Bitmap(w, h)
-            bmp.SetResolution(image.HorizontalResolution, image.VerticalResolution)
+            ' libgdiplus reads no resolution (0) from some formats; SetResolution takes only positive ones.
+            If image.HorizontalResolution > 0 AndAlso image.VerticalResolution > 0 Then bmp.SetResolution(image.HorizontalResolution, image.VerticalResolution)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
                 g.InterpolationMode = InterpolationMode.HighQualityBicubic

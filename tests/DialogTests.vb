@@ -21,6 +21,7 @@ Public Class DialogTests
                 ' Opened again from the options button: its first tab, showing the saved values.
                 Answer(Sub(f)
                            Assert.Equal(0, Find(Of TabControl)(f, "tc").SelectedIndex)
+                           Assert.False(Find(Of TabPage)(f, "tpImage").Visible)
                            Assert.Equal(300D, Find(Of NumericUpDown)(f, "nudRes").Value)
                            Assert.True(Find(Of RadioButton)(f, "rbFree").Checked)
                            Click(Find(Of Button)(f, "bCancel"))

@@ -93,10 +93,11 @@ Public Class PtjTests
     Public Sub TheSettingsTurnTheImagesAndStampTheHeader()
         Dim pdf As String = MakePdf("ptj4/d.pdf", "Turned")
         Run(Sub()
-                Fresh(MainWindow.rbPNG, rotate:=90, header:=True)
+                Fresh(MainWindow.rbJPG, rotate:=90, header:=True)
                 Convert(pdf)
             End Sub)
-        Using img As New Bitmap(Path.Combine(Work, "ptj4", "d.png"))
+        Assert.False(Directory.Exists(Path.Combine(Work, "ptj4", "rotatetmp")))
+        Using img As New Bitmap(Path.Combine(Work, "ptj4", "d.jpg"))
             ' A4 at 72 dpi is 595 x 842; turned by 90 degrees it lies on its side.
             Assert.InRange(img.Width, 841, 843)
             Assert.InRange(img.Height, 594, 596)
