@@ -69,7 +69,7 @@ Public Class About
     End Sub
 
     Private Sub Me_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        On Error Resume Next : LoadLicense()
+        On Error Resume Next : LoadLangText() : LoadLicense()
     End Sub
 
     Private Sub LoadLangText()

@@ -113,6 +113,9 @@ Partial Public Class Main
             ' Translated text can change the order, so the list is sorted again.
             ctrl.Sort()
         Next
+        ' The range box over a selected row shows that row's range, now in the new language.
+        If tlvPTD.SelectedItems.Count = 1 Then cb.Text = tlvPTD.SelectedItems(0).SubItems(3).Text
+        If tlvPTJ.SelectedItems.Count = 1 Then cbPTJPages.Text = tlvPTJ.SelectedItems(0).SubItems(3).Text
 
         ' Every item here is cast to ToolStripMenuItem, so this menu must hold no separators or
         ' other item types.

@@ -262,6 +262,7 @@ Partial Public Class Main
                     Else
                         item.SubItems(2).Text = New FileInfo(fs).Name
                         item.SubItems(2).Tag = fs
+                        item.Tag = ""
                         item.SubItems(2).ForeColor = Color.Blue
                         ok = True
 

@@ -18,11 +18,32 @@ Public Class LanguageTests
     Public Sub PickingALanguageTurnsTheWindowAndItsRowsIntoIt()
         Dim pdf As String = MakePdf("lang/l.pdf", "x")
         Dim de As XmlElement = Words("de")
+        Dim openAbout As Action = Sub() MainWindow.GetType().GetMethod("cmsHelp_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MainWindow, {MainWindow.cmsHelp, New ToolStripItemClickedEventArgs(MainWindow.tsmiHAbout)})
         Run(Sub()
+                MainWindow.rbPTH.Checked = True
+                MainWindow.bEmpty.PerformClick()
+                MainWindow.rbSame.Checked = True
+                MainWindow.AddFiles("PTTH", {pdf})
+                My.Settings.files = 0
+                Answer(DialogResult.No)
+                Answer(DialogResult.No)
+                MainWindow.bDo.PerformClick()
+                Answer(Sub(f) f.Close())
+                openAbout()
+                AssertAllAnswered()
                 MainWindow.rbPTD.Checked = True
                 MainWindow.bEmpty.PerformClick()
                 MainWindow.AddFiles("PTDJ", {pdf})
+                MainWindow.tlvPTD.Items(0).Selected = True
                 Pick("Deutsch")
+                Assert.Equal("l.html", MainWindow.tlvPTH.Items(0).SubItems(2).Text)
+                Assert.Equal(de.Item("all").InnerText, MainWindow.cb.Text)
+                Answer(Sub(f)
+                           Assert.Equal(de.Item("about").InnerText & "PDF to X", f.Text)
+                           f.Close()
+                       End Sub)
+                openAbout()
+                AssertAllAnswered()
                 Assert.Equal("de", My.Settings.lang)
                 Assert.Equal(de.Item("add").InnerText, MainWindow.bOpen.Text)
                 Assert.StartsWith(de.Item("pdf_list").InnerText, MainWindow.tlvPTD.Columns(0).Text)
