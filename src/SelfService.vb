@@ -102,7 +102,10 @@ Public Module SelfService
         End If
     End Sub
 
-    ''' <summary>The page count, or -1 when the file needs a password or the password is wrong.</summary>
+    ''' <summary>
+    ''' The page count, or -1 when the file needs a password or the password is wrong; 0 for a file
+    ''' that can't be read, so that its row is whole and its conversion ends in an error.
+    ''' </summary>
     Public Function GetPages(ByVal path As String, ByVal pwd As String) As Integer
         Try
             Using doc As PdfDocument = PdfDocument.Open(path, New ParsingOptions With {.Password = pwd})
@@ -110,6 +113,8 @@ Public Module SelfService
             End Using
         Catch ex As PdfDocumentEncryptedException
             Return -1
+        Catch ex As Exception
+            Return 0
         End Try
     End Function
 

@@ -124,4 +124,23 @@ Public Class PtdTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ADamagedPdfGetsAWholeRowAndEndsInError()
+        Dim good As String = MakePdf("ptd6/good.pdf", "Good text")
+        Dim broken As String = Path.Combine(Work, "ptd6", "broken.pdf")
+        File.WriteAllText(broken, "not a pdf")
+        Run(Sub()
+                Fresh()
+                MainWindow.AddFiles("PTDJ", {good, broken})
+                Dim row As ListViewItem = MainWindow.tlvPTD.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "broken.pdf")
+                Assert.Equal({GetWord("all"), GetWord("ready")}, {row.SubItems(3).Text, row.SubItems(4).Text})
+                Answer(DialogResult.No)
+                Answer(DialogResult.No)
+                MainWindow.bDo.PerformClick()
+                AssertAllAnswered()
+                Assert.Equal(GetWord("error"), row.SubItems(4).Text)
+                Assert.Equal("good.rtf", MainWindow.tlvPTD.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "good.pdf").SubItems(4).Text)
+            End Sub)
+    End Sub
+
 End Class
