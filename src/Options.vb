@@ -7,7 +7,8 @@ Public Class Options
     Private Sub Me_Load(sender As Object, e As EventArgs) Handles Me.Load
         If Not startPath Like "*Debug" Then On Error Resume Next
         LoadLangText()
-        ' Mono's TabControl, set while the dialog was hidden, moves only its header: only the page of the selected tab is shown.
+        ' Mono's TabControl, set while the dialog was hidden, moves only its header, so only the
+        ' page of the selected tab is shown here.
         For Each tp As TabPage In tc.TabPages
             If tp Is tc.SelectedTab Then tp.Show() Else tp.Hide()
         Next
