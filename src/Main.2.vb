@@ -166,15 +166,15 @@ Partial Public Class Main
                     End If
                     ' The first 7 characters of argument 2 are dropped and the rest is split on
                     ' "|". For example, a 7-character prefix followed by "a.pdf|b.pdf" gives two
-                    ' files. A missing or shorter argument throws here.
-                    AddFiles("PTTH", Environment.GetCommandLineArgs(2).Substring(7).Split(New Char() {"|"c}))
+                    ' files. Without argument 2 the list stays empty; a shorter one throws here.
+                    If Environment.GetCommandLineArgs.Length > 2 Then AddFiles("PTTH", Environment.GetCommandLineArgs(2).Substring(7).Split(New Char() {"|"c}))
                 Case "-PTD", "-PTJ"
                     If Environment.GetCommandLineArgs(1) = "-PTD" Then
                         rbPTD.Checked = True
                     Else
                         rbPTJ.Checked = True
                     End If
-                    AddFiles("PTDJ", Environment.GetCommandLineArgs(2).Substring(7).Split(New Char() {"|"c}))
+                    If Environment.GetCommandLineArgs.Length > 2 Then AddFiles("PTDJ", Environment.GetCommandLineArgs(2).Substring(7).Split(New Char() {"|"c}))
             End Select
         End If
     End Sub

@@ -354,8 +354,10 @@ Partial Public Class Main
             End If
         Else
             MsgBox(GetWord("invalid_range") & vbCrLf & GetWord("start_end"), MsgBoxStyle.Information, "PDF to X")
-            ' An invalid entry resets the shown range to all pages.
+            ' An invalid entry resets the shown range, its tag and the box to all pages.
             tlv.SelectedItems(0).SubItems(3).Text = GetWord("all")
+            tlv.SelectedItems(0).SubItems(2).Tag = "all"
+            CType(sender, ComboBox).Text = GetWord("all")
         End If
     End Sub
 

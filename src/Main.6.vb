@@ -143,13 +143,13 @@ Partial Public Class Main
 #Region "PTD"
 
     ''' <summary>
-    ''' The list holds the source path, output path, the row's Tag text (or ""), first page, last
-    ''' page and row index, in that order. On success, SubItems(4).Tag holds the output path, which
-    ''' ConvertPTD later uses to open results. On failure it is cleared.
+    ''' o holds the list and the row. The list holds the source path, output path, the row's Tag
+    ''' text (or ""), first page and last page, in that order. On success, SubItems(4).Tag holds the
+    ''' output path, which ConvertPTD later uses to open results. On failure it is cleared.
     ''' </summary>
     Private Sub ConvertThread(ByVal o As Object)
-        Dim p As List(Of String) = CType(o, List(Of String))
-        Dim item As ListViewItem = tlvPTD.Items.Item(CInt(p.Item(5)))
+        Dim p As List(Of String) = CType(o(0), List(Of String))
+        Dim item As ListViewItem = CType(o(1), ListViewItem)
         Dim ok As Boolean
         Try
             p2w.ConvertToWord(p.Item(0), p.Item(1), p.Item(2), p.Item(3), p.Item(4))
@@ -158,24 +158,26 @@ Partial Public Class Main
         End Try
         ' The row is updated on the form's thread: under Mono a row set from this thread was seen
         ' to fail while the form repainted the list.
-        Invoke(Sub()
-                   If ok Then
-                       item.SubItems(4).Text = Path.GetFileName(p.Item(1))
-                       item.SubItems(3).Tag = ""
-                       item.SubItems(4).Tag = p.Item(1)
-                       item.SubItems(4).ForeColor = Color.Blue
-                       _oneSuccess = True
-                   Else
-                       item.SubItems(4).Text = SelfService.GetWord("error")
-                       item.SubItems(3).Tag = "error"
-                       item.SubItems(4).ForeColor = Color.Red
-                       item.SubItems(4).Tag = Nothing
-                   End If
-               End Sub)
-        ' Reached on success and on failure alike, because every exception is caught above. If
-        ' this were skipped, _count would never reach zero and the wait loop in ConvertPTD would
-        ' never end.
-        Interlocked.Decrement(_count)
+        Try
+            Invoke(Sub()
+                       If ok Then
+                           item.SubItems(4).Text = Path.GetFileName(p.Item(1))
+                           item.SubItems(3).Tag = ""
+                           item.SubItems(4).Tag = p.Item(1)
+                           item.SubItems(4).ForeColor = Color.Blue
+                           _oneSuccess = True
+                       Else
+                           item.SubItems(4).Text = SelfService.GetWord("error")
+                           item.SubItems(3).Tag = "error"
+                           item.SubItems(4).ForeColor = Color.Red
+                           item.SubItems(4).Tag = Nothing
+                       End If
+                   End Sub)
+        Finally
+            ' Reached on success and on failure alike. If this were skipped, _count would never
+            ' reach zero and the wait loop in ConvertPTD would never end.
+            Interlocked.Decrement(_count)
+        End Try
     End Sub
 
     Public Sub ConvertPTD(ByVal convertAgain As MsgBoxResult)
@@ -249,8 +251,7 @@ Partial Public Class Main
 
             ' Rows in this batch have not been written yet, so the disk check above cannot see
             ' clashes between them. This compares against names already chosen for the batch,
-            ' ignoring case. The suffix here is checked only against the batch list, not against
-            ' the disk.
+            ' ignoring case. The suffix here is checked against the batch list and the disk.
             For Each s As String In outs
                 If s.ToLower = filename.ToLower Then
 
@@ -260,7 +261,8 @@ Partial Public Class Main
                     tmp = Path.GetDirectoryName(s) & "\" & Path.GetFileNameWithoutExtension(s)
                     i = 0
                     Do Until i > 9999
-                        If Not outs.Contains(tmp & " - " & i.ToString & Path.GetExtension(s)) Then
+                        If Not outs.Contains(tmp & " - " & i.ToString & Path.GetExtension(s)) AndAlso _
+                            Not FileIO.FileSystem.FileExists(tmp & " - " & i.ToString & Path.GetExtension(s)) Then
                             filename = tmp & " - " & i.ToString & Path.GetExtension(s)
                             Exit For
                         End If
@@ -311,14 +313,13 @@ Partial Public Class Main
             End If
             o.Add(nfp)
             o.Add(ntp)
-            ' The index travels as text, and ConvertThread reads it back with CInt.
-            o.Add(lvi.Index.ToString)
 
             t = New Thread(AddressOf ConvertThread)
             ' Incremented on this thread before Start, so a conversion that finishes at once
-            ' cannot bring _count to zero while later rows are still being queued.
+            ' cannot bring _count to zero while later rows are still being queued. The row goes
+            ' with the list, so a sort or a removal while the batch runs leaves it the same row.
             Interlocked.Increment(_count)
-            t.Start(o)
+            t.Start(New Object() {o, lvi})
 
         Next
 

@@ -361,8 +361,11 @@ Partial Public Class Main
                     Dim c As My.MySettings = My.Settings
                     Dim pdfId As Integer = SelfService.OpenPDF(lvi.ToolTipText, pwd)
                     ' A resolution below 2 is unset and gives 110; colour "W" is 8 bits, any other 24.
-                    SelfService.ExportIMG(pdfId, Path.Combine(fo, "ptjtmp"), "", codeOption, CInt(IIf(c.resolution < 2, 110, c.resolution)), CInt(IIf(c.color = "W", 8, 24)), CInt(fn), CInt(tn), 0)
-                    SelfService.ClosePDF(pdfId)
+                    Try
+                        SelfService.ExportIMG(pdfId, Path.Combine(fo, "ptjtmp"), "", codeOption, CInt(IIf(c.resolution < 2, 110, c.resolution)), CInt(IIf(c.color = "W", 8, 24)), CInt(fn), CInt(tn), 0)
+                    Finally
+                        SelfService.ClosePDF(pdfId)
+                    End Try
                     Dim divider As String
                     Dim position As TSSFL.Utility.TImage.WatermarkPosition
                     If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
@@ -385,6 +388,7 @@ Partial Public Class Main
                                         Next
                                         FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "headertmp"), d.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                                 If .use_footer Then
@@ -402,6 +406,7 @@ Partial Public Class Main
                                         Next
                                         FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "footertmp"), d.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                             End If
@@ -415,10 +420,13 @@ Partial Public Class Main
                             Dim d As New DirectoryInfo(Path.Combine(fo, "ptjtmp"))
                             FileIO.FileSystem.CreateDirectory(Path.Combine(d.FullName, "rotatetmp"))
                             For Each fi As FileInfo In d.GetFiles()
-                                Rotate(System.Drawing.Image.FromFile(fi.FullName), degree).Save(Path.Combine(d.FullName, "rotatetmp", fi.Name), imgFormat)
+                                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fi.FullName), turned As System.Drawing.Image = Rotate(img, degree)
+                                    turned.Save(Path.Combine(d.FullName, "rotatetmp", fi.Name), imgFormat)
+                                End Using
                             Next
                             FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "rotatetmp"), d.FullName, True)
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
                     ' The trial watermark comes after rotation and before the GIF step.
@@ -432,6 +440,7 @@ Partial Public Class Main
                                 Next
                                 FileIO.FileSystem.MoveDirectory(Path.Combine(d.FullName, "watertmp"), d.FullName, True)
                             Catch ex As Exception
+                                Throw
                             End Try
                         End If
                     End If
@@ -445,6 +454,7 @@ Partial Public Class Main
                             Next
                             Kill(Path.Combine(d.FullName, "*.jpg"))
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
 
@@ -466,6 +476,8 @@ Partial Public Class Main
                     Succeed = True
 
                 Catch ex As Exception
+                    ' The staging folder goes too, so that its images do not pass to the next file.
+                    If Directory.Exists(Path.Combine(fo, "ptjtmp")) Then FileIO.FileSystem.DeleteDirectory(Path.Combine(fo, "ptjtmp"), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     lvi.SubItems(4).Text = GetWord("error")
                     lvi.SubItems(3).Tag = "error"
                     lvi.SubItems(4).ForeColor = Color.Red

@@ -173,6 +173,8 @@ Public Class PTD
         Else
             MsgBox(GetWord("invalid_range") & vbNewLine & GetWord("start_end"), MsgBoxStyle.Information, "PDF to X")
             tlv.SelectedItems(0).SubItems(3).Text = GetWord("all")
+            tlv.SelectedItems(0).SubItems(2).Tag = "all"
+            cb.Text = GetWord("all")
         End If
     End Sub
     Private Sub Me_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -251,6 +253,8 @@ Public Class PTD
         Else : On Error Resume Next
         End If
         Dim outputPath As String = String.Empty, fi As FileInfo, myThread As Threading.Thread
+        ' The output paths chosen in this batch, in lower case: none of them is written yet.
+        Dim outs As New List(Of String)
         _count = 0
         _oneSuccess = False
 
@@ -283,14 +287,15 @@ Public Class PTD
                 End If
 
                 'if output file exists, output filename optimize
-                If FileIO.FileSystem.FileExists(outputPath) Then
-                    ' Tries "name - 0.ext", "name - 1.ext" and so on up to 9999. If all of them
-                    ' exist, outputPath stays the existing name.
+                If FileIO.FileSystem.FileExists(outputPath) OrElse outs.Contains(outputPath.ToLower) Then
+                    ' Tries "name - 0.ext", "name - 1.ext" and so on up to 9999, skipping names that
+                    ' exist or that this batch already chose. If all of them are taken, outputPath
+                    ' stays the existing name.
                     Dim newop As String = outputPath.Substring(0, outputPath.Length - 4)
                     Dim opExt As String = IIf(rbWord.Checked, ".doc", ".rtf").ToString()
                     Dim i As Integer = 0
                     Do While 1 = 1
-                        If Not FileIO.FileSystem.FileExists(newop & " - " & i.ToString() & opExt) Then
+                        If Not FileIO.FileSystem.FileExists(newop & " - " & i.ToString() & opExt) AndAlso Not outs.Contains((newop & " - " & i.ToString() & opExt).ToLower) Then
                             outputPath = newop & " - " & i.ToString() & opExt
                             Exit Do
                         End If
@@ -298,6 +303,7 @@ Public Class PTD
                         If i > 9999 Then Exit Do
                     Loop
                 End If
+                outs.Add(outputPath.ToLower)
 
                 Dim p1 As String = String.Empty, p2 As String = String.Empty, sp As String = String.Empty
                 ' "all" maps to 1 through the total page count; "3-10" gives 3 and 10; a single
@@ -324,7 +330,7 @@ Public Class PTD
 
                 WaitPrompt(GetWord("converting"), Me, lProgress)  'prompt converting
                 ' ConvertThread reads these by position: 0 source path, 1 output path, 2 password
-                ' from lvi.Tag or "", 3 first page, 4 last page, 5 item index.
+                ' from lvi.Tag or "", 3 first page, 4 last page.
                 Dim o As List(Of String) = New List(Of String)
                 o.Add(lvi.ToolTipText)  'add args to o
                 o.Add(outputPath)
@@ -334,14 +340,14 @@ Public Class PTD
                 End If
                 o.Add(p1)
                 o.Add(p2)
-                o.Add(lvi.Index.ToString())
 
                 ' Increment before Start so the wait loop below cannot see zero before this thread
-                ' has begun; ConvertThread decrements after its Try block, on success and on
-                ' failure alike.
+                ' has begun; ConvertThread decrements in its Finally block, on success and on
+                ' failure alike. The item goes with the list, so a sort or a removal meanwhile
+                ' leaves it the same row.
                 myThread = New Threading.Thread(AddressOf ConvertThread)    'start a new thread
                 Threading.Interlocked.Increment(_count)
-                myThread.Start(o)
+                myThread.Start(New Object() {o, lvi})
             End If
         Next
         ' Pump messages until every started thread has decremented _count, so the form keeps
@@ -365,29 +371,34 @@ Public Class PTD
         End If
     End Sub
     Public Sub ConvertThread(o As Object)
-        Dim l As List(Of String) = o
-        ' The index was captured when the thread was queued, so it refers to the item's position
-        ' at that moment.
-        Dim lvi As ListViewItem = tlv.Items(CInt(l.Item(5)))
+        Dim l As List(Of String) = o(0)
+        ' The item itself was handed over when the thread was queued.
+        Dim lvi As ListViewItem = o(1)
+        ' The row is changed on the form's thread (Invoke), which owns the list.
         Try
             p2w.ConvertToWord(l.Item(0), l.Item(1), l.Item(2), l.Item(3), l.Item(4))
             ' On success the result column shows only the output file name. The empty SubItems(3)
             ' tag keeps LoadLangText from overwriting it, and SubItems(4).Tag holds the full path
             ' used by the view and open buttons.
-            lvi.SubItems(4).Text = New FileInfo(l.Item(1)).Name
-            lvi.SubItems(3).Tag = ""
-            lvi.SubItems(4).Tag = l.Item(1) 'store the output full path to view the output file
-            lvi.SubItems(4).ForeColor = Color.Blue
-            _oneSuccess = True
+            Invoke(Sub()
+                       lvi.SubItems(4).Text = New FileInfo(l.Item(1)).Name
+                       lvi.SubItems(3).Tag = ""
+                       lvi.SubItems(4).Tag = l.Item(1) 'store the output full path to view the output file
+                       lvi.SubItems(4).ForeColor = Color.Blue
+                       _oneSuccess = True
+                   End Sub)
         Catch ex As Exception
-            lvi.SubItems(4).Text = GetWord("error")
-            ' Storing the key "error" lets LoadLangText translate this status again after a
-            ' language change.
-            lvi.SubItems(3).Tag = "error"
-            lvi.SubItems(4).ForeColor = Color.Red
-            lvi.SubItems(4).Tag = Nothing
+            Invoke(Sub()
+                       lvi.SubItems(4).Text = GetWord("error")
+                       ' Storing the key "error" lets LoadLangText translate this status again after a
+                       ' language change.
+                       lvi.SubItems(3).Tag = "error"
+                       lvi.SubItems(4).ForeColor = Color.Red
+                       lvi.SubItems(4).Tag = Nothing
+                   End Sub)
+        Finally
+            Threading.Interlocked.Decrement(_count)
         End Try
-        Threading.Interlocked.Decrement(_count)
     End Sub
     Private Sub bRemove_Click(sender As Object, e As EventArgs) Handles bRemove.Click
         If startPath Like "*Debug" Then

@@ -613,7 +613,7 @@ nextItem:
 
     Private Sub PTH_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        If Environment.GetCommandLineArgs.Length > 1 Then
+        If Environment.GetCommandLineArgs.Length > 2 Then
             ' Reads the third argument, skips its first 7 characters and splits the rest on "|",
             ' e.g. seven characters then "C:\a.pdf|C:\b.pdf" gives two paths.
             Dim fn = Environment.GetCommandLineArgs()(2).Substring(7).Split("|")

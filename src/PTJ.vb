@@ -167,6 +167,8 @@ Partial Public Class PTJ
         Else
             MsgBox(GetWord("invalid_range") & vbCrLf & GetWord("start_end"), vbInformation, "PDF to X")
             tlv.SelectedItems(0).SubItems(3).Text = GetWord("all")
+            tlv.SelectedItems(0).SubItems(2).Tag = "all"
+            cb.Text = GetWord("all")
         End If
     End Sub
     Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
@@ -398,8 +400,11 @@ Partial Public Class PTJ
                     Dim pdfId As Integer = SelfService.OpenPDF(lvi.ToolTipText, pwd)
                     ' Pages go to the staging folder fo\ptjtmp first. Colour depth is 24 bits for
                     ' true colour, otherwise 8.
-                    SelfService.ExportIMG(pdfId, fo & "\ptjtmp", "", codeOption, CInt(nudRes.Value), CInt(IIf(rbTrue.Checked, 24, 8)), CInt(fn), CInt(tn), 0)
-                    SelfService.ClosePDF(pdfId)
+                    Try
+                        SelfService.ExportIMG(pdfId, fo & "\ptjtmp", "", codeOption, CInt(nudRes.Value), CInt(IIf(rbTrue.Checked, 24, 8)), CInt(fn), CInt(tn), 0)
+                    Finally
+                        SelfService.ClosePDF(pdfId)
+                    End Try
                     Dim c As My.MySettings
                     Dim divider As String
                     Dim position As TSSFL.Utility.TImage.WatermarkPosition
@@ -429,6 +434,7 @@ Partial Public Class PTJ
                                         Next
                                         FileIO.FileSystem.MoveDirectory(d.FullName & "\headertmp", d.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                                 If .use_footer Then
@@ -446,6 +452,7 @@ Partial Public Class PTJ
                                         Next
                                         FileIO.FileSystem.MoveDirectory(d.FullName & "\footertmp", d.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                             End If
@@ -466,10 +473,13 @@ Partial Public Class PTJ
                             Dim d As New DirectoryInfo(fo & "\ptjtmp")
                             FileIO.FileSystem.CreateDirectory(d.FullName & "\rotatetmp")
                             For Each fi As FileInfo In d.GetFiles()
-                                Rotate(System.Drawing.Image.FromFile(fi.FullName), degree).Save(d.FullName & "\rotatetmp\" & fi.Name, imgFormat)
+                                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fi.FullName), turned As System.Drawing.Image = Rotate(img, degree)
+                                    turned.Save(d.FullName & "\rotatetmp\" & fi.Name, imgFormat)
+                                End Using
                             Next
                             FileIO.FileSystem.MoveDirectory(d.FullName & "\rotatetmp", d.FullName, True)
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
                     ' The trial watermark is added after rotation and before the GIF step, so it
@@ -485,6 +495,7 @@ Partial Public Class PTJ
                                 Next
                                 FileIO.FileSystem.MoveDirectory(d.FullName & "\watertmp", d.FullName, True)
                             Catch ex As Exception
+                                Throw
                             End Try
                         End If
                     End If
@@ -501,6 +512,7 @@ Partial Public Class PTJ
                             Next
                             Kill(d.FullName & "\*.jpg")
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
 
@@ -531,6 +543,8 @@ Partial Public Class PTJ
                 Catch ex As Exception
                     ' Any failure while converting this file marks only this row as error; the
                     ' loop goes on to the next file.
+                    ' The staging folder goes too, so that its images do not pass to the next file.
+                    If Directory.Exists(fo & "\ptjtmp") Then FileIO.FileSystem.DeleteDirectory(fo & "\ptjtmp", FileIO.DeleteDirectoryOption.DeleteAllContents)
                     lvi.SubItems(4).Text = GetWord("error")
                     lvi.SubItems(3).Tag = "error"
                     lvi.SubItems(4).ForeColor = Color.Red
@@ -956,7 +970,7 @@ NextFile:
     Private Sub PTH_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         ' The third command-line argument holds |-separated file paths after a 7-character prefix.
-        If Environment.GetCommandLineArgs.Length > 1 Then AddFiles(Environment.GetCommandLineArgs(2).Substring(7).Split("|"c))
+        If Environment.GetCommandLineArgs.Length > 2 Then AddFiles(Environment.GetCommandLineArgs(2).Substring(7).Split("|"c))
     End Sub
     Private Sub bReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bReset.Click
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next

@@ -631,7 +631,7 @@ nextfile:
   Private Sub PTT_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
     If Not startPath Like "*Debug" Then On Error Resume Next
 
-    If Environment.GetCommandLineArgs().Length > 1 Then
+    If Environment.GetCommandLineArgs().Length > 2 Then
       ' Only the third command-line entry is read. Its first seven characters are skipped and the
       ' rest is split on "|" into paths.
       Dim sa() As String = Environment.GetCommandLineArgs()(2).Substring(7).Split("|")

@@ -54,6 +54,30 @@ Public Class PtdTests
     End Sub
 
     <Fact>
+    Public Sub SameNamesInOneFolderGetNamesThatAreFreeInTheBatchAndOnDisk()
+        Dim a As String = MakePdf("ptd7/a/x.pdf", "From folder a")
+        Dim b As String = MakePdf("ptd7/b/x.pdf", "From folder b")
+        Dim out As String = Path.Combine(Work, "ptd7", "out")
+        Directory.CreateDirectory(out)
+        File.WriteAllText(Path.Combine(out, "x - 0.rtf"), "kept")
+        Run(Sub()
+                Fresh()
+                MainWindow.rbCustomize.Checked = True
+                MainWindow.tbPath.Text = out
+                MainWindow.AddFiles("PTDJ", {a, b})
+                Answer(DialogResult.No)
+                Answer(DialogResult.No)
+                MainWindow.bDo.PerformClick()
+                AssertAllAnswered()
+                MainWindow.rbSame.Checked = True
+            End Sub)
+        Assert.Equal("kept", File.ReadAllText(Path.Combine(out, "x - 0.rtf")))
+        Dim texts As String = File.ReadAllText(Path.Combine(out, "x.rtf")) & File.ReadAllText(Path.Combine(out, "x - 1.rtf"))
+        Assert.Contains("From folder a", texts)
+        Assert.Contains("From folder b", texts)
+    End Sub
+
+    <Fact>
     Public Sub AddFilesSkipsWhatIsNotANewPdf()
         Dim pdf As String = MakePdf("ptd3/a.pdf", "a")
         File.WriteAllText(Path.Combine(Work, "ptd3", "note.txt"), "not a pdf")
