@@ -354,7 +354,7 @@ Partial Public Class Main
             Select Case MsgBox( _
                 SelfService.GetWord("complete") + vbNewLine + _
                 SelfService.GetWord("view_now_other"), _
-                MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, _
+                MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, _
                 "PDF to X")
                 Case MsgBoxResult.Yes
                     For Each item As ListViewItem In tlvPTD.Items

@@ -1,7 +1,5 @@
 Imports System.Drawing.Drawing2D
 Imports TSSFL.UIControl
-Imports TSSFL.Foundation
-Imports TSSFL.Framework
 Imports EasyConverterLib
 Imports System.Threading
 

@@ -103,7 +103,7 @@ Public Class PTT
         ' Mod binds tighter than +, so this is 2 + 1 + (32 Mod 4096) = 35, which is YesNoCancel
         ' with Question. Yes reconverts every item, No converts only pending or failed items, and
         ' Cancel aborts.
-        _convertAgain = MsgBox(GetWord("already_converted"), MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question Mod 4096, "PDF to X")
+        _convertAgain = MsgBox(GetWord("already_converted"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "PDF to X")
         If _convertAgain = MsgBoxResult.Cancel Then Exit Sub
         Exit For
       End If
@@ -290,7 +290,7 @@ Public Class PTT
     If FileIO.FileSystem.FileExists(My.Settings.play_sound) Then My.Computer.Audio.Play(My.Settings.play_sound)
 
     If IsConverted Then
-      If MsgBox(GetWord("complete") & vbNewLine & GetWord("view_now_other"), MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question Mod 4096, "PDF to X") = MsgBoxResult.Yes Then
+      If MsgBox(GetWord("complete") & vbNewLine & GetWord("view_now_other"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "PDF to X") = MsgBoxResult.Yes Then
         For Each tlvit As ListViewItem In tlv.Items
           ' This opens every item holding an output path, including items not converted in this
           ' run.
