@@ -86,8 +86,7 @@ Partial Public Class PTH
         opnDlg.Multiselect = True
         ' On Cancel, FileNames is empty and AddFiles returns at once.
         opnDlg.ShowDialog()
-        Dim files = opnDlg.FileNames
-        AddFiles(files)
+        AddFiles(opnDlg.FileNames)
     End Sub
 
     Private Sub bDo_Click(sender As System.Object, e As System.EventArgs) Handles bDo.Click
@@ -212,9 +211,6 @@ Partial Public Class PTH
         Dim fd As FileInfo
         Dim isName As Boolean
 
-        Dim fso As String = String.Empty
-        Dim fdo As String = String.Empty
-
         'Go through every item.
         For Each item As ListViewItem In tlv.Items
             If Not FileIO.FileSystem.FileExists(item.Text) Then
@@ -266,9 +262,7 @@ Partial Public Class PTH
                 WaitPrompt(GetWord("converting"), Me, lProgress)
 
                 Try
-                    fso = item.Text
-                    fdo = fs
-                    PDF_to_HTML_VB6(fso, fdo)
+                    PDF_to_HTML_VB6(item.Text, fs)
 
                     ' Success is judged only by the output file existing afterwards.
                     If Not FileIO.FileSystem.FileExists(fs) Then
@@ -359,17 +353,17 @@ Partial Public Class PTH
 
     Private Sub bViewOutput_Click(sender As System.Object, e As System.EventArgs) Handles bViewOutput.Click
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        Dim noView As Boolean
+        Dim viewed As Boolean
         For Each item As ListViewItem In tlv.SelectedItems
             If item.SubItems(2).Tag Is Nothing Then Continue For
             If FileIO.FileSystem.FileExists(item.SubItems(2).Tag.ToString) Then
                 TSSFL.Utility.TFile.ExecFileFolder(item.SubItems(2).Tag.ToString, AppWinStyle.NormalFocus)
-                ' noView is set once at least one output opens; the message shows only when none
+                ' viewed is set once at least one output opens; the message shows only when none
                 ' did.
-                noView = True
+                viewed = True
             End If
         Next
-        If Not noView Then MsgBox(GetWord("no_view"), MsgBoxStyle.Information, "PDF to X")
+        If Not viewed Then MsgBox(GetWord("no_view"), MsgBoxStyle.Information, "PDF to X")
     End Sub
 
     Private Sub cms_ItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cms.ItemClicked
@@ -380,14 +374,14 @@ Partial Public Class PTH
             Case "tsmiRemove" : bRemove_Click(Me, New EventArgs)
             Case "tsmiEmpty" : bEmpty_Click(Me, New EventArgs)
             Case "tsmiPDF"
-                Dim noPDF As Boolean
+                Dim opened As Boolean
                 For Each item As ListViewItem In tlv.SelectedItems
                     If FileIO.FileSystem.FileExists(item.Text) Then
                         TSSFL.Utility.TFile.ExecFileFolder(item.Text, AppWinStyle.NormalFocus)
-                        noPDF = True
+                        opened = True
                     End If
                 Next
-                If Not noPDF Then MsgBox(GetWord("no_pdf_view"), MsgBoxStyle.Information, "PDF to X")
+                If Not opened Then MsgBox(GetWord("no_pdf_view"), MsgBoxStyle.Information, "PDF to X")
             Case "tsmiOutput" : bViewOutput_Click(Me, New EventArgs)
         End Select
     End Sub
@@ -539,13 +533,13 @@ nextItem:
         ' Any spare width beyond a 40 px margin goes 40/20/40 to the columns. With designer widths
         ' 373+105+237 = 715 in a 717 px list, nothing changes; with 140 px spare, the columns gain
         ' 40, 20 and 40.
-        Dim siz As Integer = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width
-        If siz > 40 Then
-            siz -= 40
+        Dim gap As Integer = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width
+        If gap > 40 Then
+            gap -= 40
 
-            tlv.Columns(0).Width += CInt(siz * 0.4)
-            tlv.Columns(1).Width += CInt(siz * 0.2)
-            tlv.Columns(2).Width += CInt(siz * 0.4)
+            tlv.Columns(0).Width += CInt(gap * 0.4)
+            tlv.Columns(1).Width += CInt(gap * 0.2)
+            tlv.Columns(2).Width += CInt(gap * 0.4)
         End If
     End Sub
 

@@ -47,8 +47,7 @@ Public Class PTT
       bOpenPDF.Top = tlv.Top + tlvitem.Position.Y
       bOpenPDF.BringToFront()
 
-      Dim result_now As String = tlvitem.SubItems(2).Text
-      If InStrings(result_now, {GetWord("ready"), GetWord("no_exist"), GetWord("need_pass") & "/" & GetWord("error")}) = True Then
+      If InStrings(tlvitem.SubItems(2).Text, {GetWord("ready"), GetWord("no_exist"), GetWord("need_pass") & "/" & GetWord("error")}) = True Then
         bOpenResult.Visible = False
       Else
         bOpenResult.Visible = True
@@ -65,13 +64,12 @@ Public Class PTT
   Private Sub bOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bOpen.Click
     If Not startPath Like "*Debug" Then On Error Resume Next
 
-    Dim du As New OpenFileDialog
-    du.Filter = GetWord("pdf_file")
-    du.Multiselect = True
-    du.ShowDialog()
-    Dim fn() As String = du.FileNames
+    Dim ofd As New OpenFileDialog
+    ofd.Filter = GetWord("pdf_file")
+    ofd.Multiselect = True
+    ofd.ShowDialog()
 
-    AddFiles(fn)
+    AddFiles(ofd.FileNames)
   End Sub
 
   Private Sub bDo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDo.Click
@@ -100,9 +98,7 @@ Public Class PTT
     _convertAgain = MsgBoxResult.Yes
     For Each tlvitem As ListViewItem In tlv.Items
       If InStrings(tlvitem.SubItems(2).Text, {GetWord("ready"), GetWord("no_exist"), GetWord("need_pass") & "/" & GetWord("error")}) = False Then
-        ' Mod binds tighter than +, so this is 2 + 1 + (32 Mod 4096) = 35, which is YesNoCancel
-        ' with Question. Yes reconverts every item, No converts only pending or failed items, and
-        ' Cancel aborts.
+        ' Yes reconverts every item, No converts only pending or failed items, and Cancel aborts.
         _convertAgain = MsgBox(GetWord("already_converted"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "PDF to X")
         If _convertAgain = MsgBoxResult.Cancel Then Exit Sub
         Exit For
@@ -152,14 +148,14 @@ Public Class PTT
     If Not startPath Like "*Debug" Then On Error Resume Next
 
     rbCustomize.Checked = True
-    Dim du As New FolderBrowserDialog
-    du.Description = GetWord("sel_out")
-    du.ShowDialog()
+    Dim fbd As New FolderBrowserDialog
+    fbd.Description = GetWord("sel_out")
+    fbd.ShowDialog()
     ' A cancelled folder dialog returns an empty path, which leaves tbPath unchanged.
-    If du.SelectedPath.Length < 1 Then
+    If fbd.SelectedPath.Length < 1 Then
       Exit Sub
     End If
-    tbPath.Text = du.SelectedPath
+    tbPath.Text = fbd.SelectedPath
   End Sub
 
   Private Sub bView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bView.Click
@@ -188,8 +184,6 @@ Public Class PTT
     Dim IsConverted As Boolean
     Dim OutputFN As String = String.Empty
     Dim FI As System.IO.FileInfo
-    Dim inP As String = String.Empty
-    Dim oP As String = String.Empty
     For Each tlvit As ListViewItem In tlv.Items
       ' Determine whether a file has been removed.
       If FileIO.FileSystem.FileExists(tlvit.Text) = False Then
@@ -233,9 +227,7 @@ Public Class PTT
         WaitPrompt(GetWord("converting"), Me, lProgress)
 
         Try
-          inP = tlvit.Text
-          oP = OutputFN
-          PDF_to_Text_VB6(inP, oP)
+          PDF_to_Text_VB6(tlvit.Text, OutputFN)
 
           ' Success is judged only by whether the output file exists. No exception is needed for
           ' an item to be marked failed.
@@ -367,7 +359,7 @@ Public Class PTT
   End Sub
 
   Private Sub cms_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cms.ItemClicked
-    Dim result As Boolean
+    Dim opened As Boolean
     If Not startPath Like "*Debug" Then On Error Resume Next
 
     cms.Visible = False
@@ -382,10 +374,10 @@ Public Class PTT
         For Each tlvitem As ListViewItem In tlv.SelectedItems
           If FileIO.FileSystem.FileExists(tlvitem.Text) Then
             TFile.ExecFileFolder(tlvitem.Text, AppWinStyle.NormalFocus)
-            result = True
+            opened = True
           End If
         Next
-        If result = False Then MsgBox(GetWord("no_pdf_view"), vbInformation, "PDF to X")
+        If opened = False Then MsgBox(GetWord("no_pdf_view"), vbInformation, "PDF to X")
       Case "tsmiOutput"
         bViewOutput_Click(Me, New System.EventArgs)
     End Select
@@ -472,7 +464,7 @@ nextfile:
     bViewOutput.Width = 10
 
     ' Find indexed column.
-    Dim indexable_c As Int32
+    Dim sortedColumn As Int32
 
     ' Assign currently loaded language-specific text.
     For Each c As Control In Me.Controls
@@ -502,7 +494,7 @@ nextfile:
     Next
 
     For Each clh As ColumnHeader In tlv.Columns
-      If clh.Text.Contains("▲") OrElse clh.Text.Contains("▼") Then indexable_c = clh.Index
+      If clh.Text.Contains("▲") OrElse clh.Text.Contains("▼") Then sortedColumn = clh.Index
       If clh.Tag Is Nothing = False Then
         If clh.Tag.ToString.Length > 0 Then clh.Text = GetWord(clh.Tag.ToString)
       End If
@@ -520,9 +512,9 @@ nextfile:
     Next
 
     If tlv.Sorting = SortOrder.Ascending Then
-      tlv.Columns(indexable_c).Text &= " ▲"
+      tlv.Columns(sortedColumn).Text &= " ▲"
     Else
-      tlv.Columns(indexable_c).Text &= " ▼"
+      tlv.Columns(sortedColumn).Text &= " ▼"
     End If
 
     For Each toi As Object In cms.Items
@@ -545,12 +537,12 @@ nextfile:
 
     ' Spare width beyond 40 pixels is shared 40/20/40. For example, an 817-pixel list with 715
     ' pixels of columns leaves 62 pixels, which adds 25, 12 and 25.
-    Dim alt_pdf As Int32 = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width
-    If alt_pdf > 40 Then
-      alt_pdf -= 40
-      tlv.Columns(0).Width += CInt(alt_pdf * 0.4)
-      tlv.Columns(1).Width += CInt(alt_pdf * 0.2)
-      tlv.Columns(2).Width += CInt(alt_pdf * 0.4)
+    Dim gap As Int32 = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width
+    If gap > 40 Then
+      gap -= 40
+      tlv.Columns(0).Width += CInt(gap * 0.4)
+      tlv.Columns(1).Width += CInt(gap * 0.2)
+      tlv.Columns(2).Width += CInt(gap * 0.4)
     End If
   End Sub
 
