@@ -72,9 +72,9 @@ Partial Public Class Main
             Case "bPTJOpenResult" : If tlv.SelectedItems.Item(0).SubItems(4).Tag IsNot Nothing Then OpenResult(tlv.SelectedItems.Item(0).SubItems(4).Tag.ToString, True)
             Case "bPTTOpenResult", "bPTHOpenResult" : If tlv.SelectedItems.Item(0).SubItems(2).Tag IsNot Nothing Then OpenResult(tlv.SelectedItems.Item(0).SubItems(2).Tag.ToString, False)
             Case "bOpt" : Options.tc.SelectedIndex = 0 : Options.ShowDialog(Me)
-            Case "bLang" : cmsLangs.Show(CType(bLang, Control), 0, bLang.Height)
-            Case "bLicense" : cmsLicense.Show(CType(bLicense, Control), 0, bLicense.Height)
-            Case "bHelp" : cmsHelp.Show(CType(bHelp, Control), 0, bHelp.Height)
+            Case "bLang" : cmsLangs.Show(bLang, 0, bLang.Height)
+            Case "bLicense" : cmsLicense.Show(bLicense, 0, bLicense.Height)
+            Case "bHelp" : cmsHelp.Show(bHelp, 0, bHelp.Height)
             Case "bOpen"
                 Dim ofd As New OpenFileDialog
                 ofd.Filter = GetWord("pdf_file")
@@ -90,17 +90,17 @@ Partial Public Class Main
                 End Select
             Case "bViewOutput" : ViewOut("F")
             Case "bRemove"
-                Dim o As Boolean
+                Dim removed As Boolean
                 tlv.BeginUpdate()
                 ' Stays True only while the selected items are being removed.
                 _removing = True
                 For Each lvi As ListViewItem In tlv.SelectedItems
                     lvi.Remove()
-                    o = True
+                    removed = True
                 Next
                 _removing = False
                 tlv.EndUpdate()
-                If o = False Then
+                If removed = False Then
                     MsgBox(GetWord("no_remove"), MsgBoxStyle.Information, "PDF to X")
                 End If
             Case "bEmpty"
@@ -142,8 +142,8 @@ Partial Public Class Main
         tbPath.Text = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 
         'Sort customization
-        Dim Ltlv As New List(Of TListView) From {tlvPTD, tlvPTT, tlvPTH, tlvPTJ}
-        For Each tlv As TListView In Ltlv
+        Dim lists As New List(Of TListView) From {tlvPTD, tlvPTT, tlvPTH, tlvPTJ}
+        For Each tlv As TListView In lists
             ' The arrow marks column 0 as the sort column. The comparer and Sorting are set to
             ' match it, ascending.
             tlv.Columns.Item(0).Text += " ▲"

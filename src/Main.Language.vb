@@ -65,10 +65,10 @@ Partial Public Class Main
             Case rbPTJ.Checked
                 tt.SetToolTip(bDo, GetWord("convert_all_tip"))
         End Select
-        Dim L As New List(Of TListView) From {
+        Dim lists As New List(Of TListView) From {
             tlvPTD, tlvPTT, tlvPTH, tlvPTJ
         }
-        For Each ctrl As TListView In L
+        For Each ctrl As TListView In lists
             For Each lvhTitle As ColumnHeader In ctrl.Columns
                 ' Setting the translated title drops the sort arrow, so the arrowed column index
                 ' is kept and the arrow is added again below.

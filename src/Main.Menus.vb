@@ -286,15 +286,15 @@ eh:
              ByVal e As System.EventArgs) Handles tlvPTD.DoubleClick, _
       tlvPTJ.DoubleClick, tlvPTT.DoubleClick, tlvPTH.DoubleClick
         If startPath Like "*Debug" = False Then On Error GoTo eh
-        Dim newtlv As TListView = sender
+        Dim tlv As TListView = sender
         ' Double-clicking with nothing selected acts like the Add button.
-        If newtlv.SelectedItems.Count < 1 Then bOpen.PerformClick() : Exit Sub
+        If tlv.SelectedItems.Count < 1 Then bOpen.PerformClick() : Exit Sub
         ' In the PTD and PTJ lists the full path is kept in the tooltip; in the other lists it is
         ' the item text. Only the first selected item is opened.
         Dim pdf As String = _
-            IIf(InStrings(newtlv.Name, "tlvPTD", "tlvPTJ"), _
-            newtlv.SelectedItems.Item(0).ToolTipText, _
-            newtlv.SelectedItems.Item(0).Text).ToString
+            IIf(InStrings(tlv.Name, "tlvPTD", "tlvPTJ"), _
+            tlv.SelectedItems.Item(0).ToolTipText, _
+            tlv.SelectedItems.Item(0).Text).ToString
         If FileIO.FileSystem.FileExists(pdf) Then
             ExecFileFolder(pdf, AppWinStyle.NormalFocus)
         Else
@@ -329,10 +329,10 @@ eh:
     Private Sub ViewIn(ByVal type As String)
         If startPath Like "*Debug" = False Then On Error GoTo eh
         Dim opened As Boolean
-        Dim newtlv As TListView = GetCurrentList()
-        For Each item As ListViewItem In newtlv.SelectedItems
+        Dim tlv As TListView = GetCurrentList()
+        For Each item As ListViewItem In tlv.SelectedItems
             Dim pdf As String = _
-                IIf(InStrings(newtlv.Name, "tlvPTD", "tlvPTJ"), _
+                IIf(InStrings(tlv.Name, "tlvPTD", "tlvPTJ"), _
                 item.ToolTipText, item.Text).ToString
             If type = "F" Then
                 If FileIO.FileSystem.FileExists(pdf) Then ExecFileFolder(pdf, AppWinStyle.NormalFocus) : opened = True
