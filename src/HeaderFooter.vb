@@ -39,15 +39,15 @@ Public Class HeaderFooter
         Dim p As String = StrConv(k, VbStrConv.ProperCase)
         Dim s As My.MySettings = My.Settings
         Dim f As Font = Part(gb, "b" & p & "Font").Tag
-        s("use_" & k) = CBool(Part(gb, "cb" & p).Checked)
-        s(k & "_text") = CStr(Part(gb, "tb" & p).Text)
+        s("use_" & k) = Part(gb, "cb" & p).Checked
+        s(k & "_text") = Part(gb, "tb" & p).Text
         s(k & "_fn") = f.Name
         s(k & "_fs") = CInt(f.SizeInPoints)
         s(k & "_bold") = f.Bold
         s(k & "_italic") = f.Italic
         s(k & "_under") = f.Underline
         s(k & "_pos") = If(Part(gb, "rb" & p & "L").Checked, "L", If(Part(gb, "rb" & p & "R").Checked, "R", "C"))
-        s(k & "_color") = CInt(Part(gb, "b" & p & "Color").BackColor.ToArgb)
+        s(k & "_color") = Part(gb, "b" & p & "Color").BackColor.ToArgb
         s(k & "_trans") = CInt(Part(gb, "nud" & p & "Trans").Value)
     End Sub
 

@@ -15,7 +15,7 @@ Public Module PageRenderer
                 If letter.Value.Trim.Length = 0 Then Continue For
                 Dim size As Single = CSng(Math.Max(1, letter.PointSize) * scale)
                 Using font As New Font("Arial", size, GraphicsUnit.Pixel)
-                    ' PDF y runs up from the bottom; the baseline sits about 0.8 em below the top.
+                    ' PDF y runs up from the bottom; the baseline sits about 0.9 em below the top.
                     g.DrawString(letter.Value, font, Brushes.Black, CSng(letter.StartBaseLine.X * scale), CSng((page.Height - letter.StartBaseLine.Y) * scale - size * 0.9))
                 End Using
             Next
