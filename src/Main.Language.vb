@@ -18,7 +18,7 @@ Partial Public Class Main
         bEmpty.Width = 10
         bViewOutput.Width = 10
 
-        Dim c As Integer
+        Dim sortedColumn As Integer
         Dim found As Boolean
         For Each ctrl As Control In Me.Controls
             ' AccessibleDescription holds the text key and AccessibleName the tooltip key; an
@@ -73,16 +73,16 @@ Partial Public Class Main
                 ' Setting the translated title drops the sort arrow, so the arrowed column index
                 ' is kept and the arrow is added again below.
                 If lvhTitle.Text.Contains("▲") OrElse lvhTitle.Text.Contains("▼") Then
-                    c = lvhTitle.Index
+                    sortedColumn = lvhTitle.Index
                 End If
                 If lvhTitle.Tag IsNot Nothing AndAlso lvhTitle.Tag.ToString.Length > 0 Then lvhTitle.Text = GetWord(lvhTitle.Tag.ToString)
             Next
 
             ' Any order other than Ascending, None included, shows the down arrow.
             If ctrl.Sorting = SortOrder.Ascending Then
-                ctrl.Columns(c).Text &= " ▲"
+                ctrl.Columns(sortedColumn).Text &= " ▲"
             Else
-                ctrl.Columns(c).Text &= " ▼"
+                ctrl.Columns(sortedColumn).Text &= " ▼"
             End If
 
             ' These two lists need at least five subitems: the Tag on subitem 2 keys the text of

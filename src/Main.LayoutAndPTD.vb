@@ -148,11 +148,11 @@ Partial Public Class Main
     ''' output path, which ConvertPTD later uses to open results. On failure it is cleared.
     ''' </summary>
     Private Sub ConvertThread(ByVal o As Object)
-        Dim p As List(Of String) = CType(o(0), List(Of String))
+        Dim args As List(Of String) = CType(o(0), List(Of String))
         Dim item As ListViewItem = CType(o(1), ListViewItem)
         Dim ok As Boolean
         Try
-            p2w.ConvertToWord(p.Item(0), p.Item(1), p.Item(2), p.Item(3), p.Item(4))
+            p2w.ConvertToWord(args.Item(0), args.Item(1), args.Item(2), args.Item(3), args.Item(4))
             ok = True
         Catch ex As Exception
         End Try
@@ -161,9 +161,9 @@ Partial Public Class Main
         Try
             Invoke(Sub()
                        If ok Then
-                           item.SubItems(4).Text = Path.GetFileName(p.Item(1))
+                           item.SubItems(4).Text = Path.GetFileName(args.Item(1))
                            item.SubItems(3).Tag = ""
-                           item.SubItems(4).Tag = p.Item(1)
+                           item.SubItems(4).Tag = args.Item(1)
                            item.SubItems(4).ForeColor = Color.Blue
                            _oneSuccess = True
                        Else

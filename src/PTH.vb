@@ -454,7 +454,7 @@ nextItem:
         bEmpty.Width = 10
         bViewOutput.Width = 10
 
-        Dim c_sort As Integer
+        Dim sortedColumn As Integer
 
         'Load language variables to interface.
         For Each c As Control In Me.Controls
@@ -485,7 +485,7 @@ nextItem:
         For Each ch As ColumnHeader In tlv.Columns
             ' The sorted column must be read before the header is translated, since the
             ' translation drops the arrow; it defaults to column 0.
-            If ch.Text.Contains("▲") OrElse ch.Text.Contains("▼") Then c_sort = ch.Index
+            If ch.Text.Contains("▲") OrElse ch.Text.Contains("▼") Then sortedColumn = ch.Index
             If ch.Tag IsNot Nothing Then
                 If ch.Tag.ToString.Length > 0 Then ch.Text = GetWord(ch.Tag.ToString)
             End If
@@ -506,9 +506,9 @@ nextItem:
         Next
 
         If tlv.Sorting = Windows.Forms.SortOrder.Ascending Then
-            tlv.Columns(c_sort).Text &= " ▲"
+            tlv.Columns(sortedColumn).Text &= " ▲"
         Else
-            tlv.Columns(c_sort).Text &= " ▼"
+            tlv.Columns(sortedColumn).Text &= " ▼"
         End If
 
         'Load context menu.
