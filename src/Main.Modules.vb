@@ -366,14 +366,12 @@ Partial Public Class Main
                     Finally
                         SelfService.ClosePDF(pdfId)
                     End Try
-                    Dim divider As String
                     Dim position As TSSFL.Utility.TImage.WatermarkPosition
                     If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
                         With c
                             If .use_header OrElse .use_footer Then
                                 If .use_header Then
-                                    divider = .header_pos
-                                    Select Case divider
+                                    Select Case .header_pos
                                         Case "L" : position = TSSFL.Utility.TImage.WatermarkPosition.TopLeft
                                         Case "C" : position = TSSFL.Utility.TImage.WatermarkPosition.TopCenter
                                         Case "R" : position = TSSFL.Utility.TImage.WatermarkPosition.TopRight
@@ -392,8 +390,7 @@ Partial Public Class Main
                                     End Try
                                 End If
                                 If .use_footer Then
-                                    divider = .footer_pos
-                                    Select Case divider
+                                    Select Case .footer_pos
                                         Case "L" : position = TSSFL.Utility.TImage.WatermarkPosition.DownLeft
                                         Case "C" : position = TSSFL.Utility.TImage.WatermarkPosition.DownCenter
                                         Case "R" : position = TSSFL.Utility.TImage.WatermarkPosition.DownRight

@@ -252,7 +252,7 @@ Public Class PTD
         If startPath Like "*Debug" Then
         Else : On Error Resume Next
         End If
-        Dim outputPath As String = String.Empty, fi As FileInfo, myThread As Threading.Thread
+        Dim outputPath As String = String.Empty, myThread As Threading.Thread
         ' The output paths chosen in this batch, in lower case: none of them is written yet.
         Dim outs As New List(Of String)
         _count = 0
@@ -281,8 +281,7 @@ Public Class PTD
                 End If
 
                 If rbSame.Checked Then
-                    fi = New FileInfo(lvi.ToolTipText)
-                    outputPath = fi.DirectoryName & "\" & outputPath
+                    outputPath = New FileInfo(lvi.ToolTipText).DirectoryName & "\" & outputPath
                 Else : outputPath = tbPath.Text & "\" & outputPath
                 End If
 
@@ -371,19 +370,19 @@ Public Class PTD
         End If
     End Sub
     Public Sub ConvertThread(o As Object)
-        Dim l As List(Of String) = o(0)
+        Dim args As List(Of String) = o(0)
         ' The item itself was handed over when the thread was queued.
         Dim lvi As ListViewItem = o(1)
         ' The row is changed on the form's thread (Invoke), which owns the list.
         Try
-            p2w.ConvertToWord(l.Item(0), l.Item(1), l.Item(2), l.Item(3), l.Item(4))
+            p2w.ConvertToWord(args.Item(0), args.Item(1), args.Item(2), args.Item(3), args.Item(4))
             ' On success the result column shows only the output file name. The empty SubItems(3)
             ' tag keeps LoadLangText from overwriting it, and SubItems(4).Tag holds the full path
             ' used by the view and open buttons.
             Invoke(Sub()
-                       lvi.SubItems(4).Text = New FileInfo(l.Item(1)).Name
+                       lvi.SubItems(4).Text = New FileInfo(args.Item(1)).Name
                        lvi.SubItems(3).Tag = ""
-                       lvi.SubItems(4).Tag = l.Item(1) 'store the output full path to view the output file
+                       lvi.SubItems(4).Tag = args.Item(1) 'store the output full path to view the output file
                        lvi.SubItems(4).ForeColor = Color.Blue
                        _oneSuccess = True
                    End Sub)
@@ -585,7 +584,7 @@ Public Class PTD
         bEmpty.Width = 10
         bViewOutput.Width = 10
         'load text from language class
-        Dim repIdx As Integer
+        Dim sortedColumn As Integer
 
         ' Translation reaches top-level controls and one level inside group boxes only.
         For Each ctl As Control In Me.Controls()
@@ -615,7 +614,7 @@ Public Class PTD
         For Each lvc As ColumnHeader In tlv.Columns()
             ' The translated header text drops the arrow, so remember which column carried it and
             ' add it back below.
-            If lvc.Text.Contains("▲") Or lvc.Text.Contains("▼") Then repIdx = lvc.Index
+            If lvc.Text.Contains("▲") Or lvc.Text.Contains("▼") Then sortedColumn = lvc.Index
             If Not lvc.Tag Is Nothing Then
                 If lvc.Tag.ToString.Length > 0 Then lvc.Text = GetWord(lvc.Tag.ToString)
             End If
@@ -633,8 +632,8 @@ Public Class PTD
             End If
         Next
         If tlv.Sorting = SortOrder.Ascending Then
-            tlv.Columns(repIdx).Text &= " ▲"
-        Else : tlv.Columns(repIdx).Text &= " ▼"
+            tlv.Columns(sortedColumn).Text &= " ▲"
+        Else : tlv.Columns(sortedColumn).Text &= " ▼"
         End If
         'combo boxes items
         cb.Items.Clear()

@@ -176,7 +176,7 @@ Partial Public Class PTJ
         SaveSettings()
     End Sub
     '初始化
-    Private Sub Main_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Me_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         il.Images.Add(My.Resources.locked24)
         il.Images.Add(My.Resources.unlocked24)
@@ -265,7 +265,6 @@ Partial Public Class PTJ
         Select Case True
             Case rbJPG.Checked
                 My.Settings.jformat = "JPG"
-                rbJPG.Checked = True
             Case rbPNG.Checked : My.Settings.jformat = "PNG"
             Case rbGIF.Checked : My.Settings.jformat = "GIF"
             Case rbBMP.Checked : My.Settings.jformat = "BMP"
@@ -339,7 +338,6 @@ Partial Public Class PTJ
     Private Sub Convert()
         ' Becomes true once any file converts, and only then is the completion prompt shown.
         Dim Succeed As Boolean
-        Succeed = Nothing
         Dim fo As String = String.Empty
         For Each lvi As ListViewItem In tlv.Items
             If Not FileIO.FileSystem.FileExists(lvi.ToolTipText) Then
@@ -406,15 +404,13 @@ Partial Public Class PTJ
                         SelfService.ClosePDF(pdfId)
                     End Try
                     Dim c As My.MySettings
-                    Dim divider As String
                     Dim position As TSSFL.Utility.TImage.WatermarkPosition
                     c = My.Settings
                     If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
                         With c
                             If .use_header OrElse .use_footer Then
                                 If .use_header Then
-                                    divider = .header_pos
-                                    Select Case divider
+                                    Select Case .header_pos
                                         Case "L" : position = TSSFL.Utility.TImage.WatermarkPosition.TopLeft
                                         Case "C" : position = TSSFL.Utility.TImage.WatermarkPosition.TopCenter
                                         Case "R" : position = TSSFL.Utility.TImage.WatermarkPosition.TopRight
@@ -438,8 +434,7 @@ Partial Public Class PTJ
                                     End Try
                                 End If
                                 If .use_footer Then
-                                    divider = .footer_pos
-                                    Select Case divider
+                                    Select Case .footer_pos
                                         Case "L" : position = TSSFL.Utility.TImage.WatermarkPosition.DownLeft
                                         Case "C" : position = TSSFL.Utility.TImage.WatermarkPosition.DownCenter
                                         Case "R" : position = TSSFL.Utility.TImage.WatermarkPosition.DownRight
@@ -711,7 +706,7 @@ NextLvi:
                 If .SubItems(2).Text = "-1" Then
                     .SubItems(2).Text = GetWord("need_pass")
                     .SubItems(2).ForeColor = Color.Red
-                    ' Image index 0 is the locked icon, which Main_Load adds first. Unlocked rows
+                    ' Image index 0 is the locked icon, which Me_Load adds first. Unlocked rows
                     ' keep the default index, which is why the test below checks for not equal to
                     ' 0.
                     .ImageIndex = 0
@@ -742,7 +737,7 @@ NextFile:
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         bRemove.AutoSize = False : bEmpty.AutoSize = False : bViewOutput.AutoSize = False '清空右邊按鈕的自動大小調整，設定左邊按鈕大小以設定文字
         bRemove.Width = 10 : bEmpty.Width = 10 : bViewOutput.Width = 10 '設定左邊按鈕大小讓文字顯示出來，設定為極小值
-        Dim i As Integer
+        Dim sortedColumn As Integer
         For Each c As Control In Me.Controls
             If Not c.AccessibleDescription Is Nothing Then
                 If c.AccessibleDescription.Length > 0 Then
@@ -799,7 +794,7 @@ NextFile:
         ' retranslation drops the arrow. It is put back below.
         For Each ch As ColumnHeader In tlv.Columns
             If ch.Text.Contains("▲") OrElse ch.Text.Contains("▼") Then
-                i = ch.Index
+                sortedColumn = ch.Index
             End If
 
             If Not ch.Tag Is Nothing Then
@@ -829,11 +824,11 @@ NextFile:
         Next
 
         If tlv.Sorting = SortOrder.Ascending Then
-            With tlv.Columns(i)
+            With tlv.Columns(sortedColumn)
                 .Text &= " ▲"
             End With
         Else
-            With tlv.Columns(i)
+            With tlv.Columns(sortedColumn)
                 .Text &= " ▼"
             End With
         End If
@@ -905,15 +900,15 @@ NextFile:
 
         ' Spare list width beyond 40 pixels is shared out across the columns as 30, 12, 18, 20 and
         ' 20 percent. At design widths, 717 - 715 = 2, so nothing is added.
-        Dim averageWidth As Integer = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width - tlv.Columns(3).Width - tlv.Columns(4).Width
+        Dim gap As Integer = tlv.Width - tlv.Columns(0).Width - tlv.Columns(1).Width - tlv.Columns(2).Width - tlv.Columns(3).Width - tlv.Columns(4).Width
 
-        If averageWidth > 40 Then
-            averageWidth -= 40
-            tlv.Columns(0).Width += CInt(averageWidth * 0.3)
-            tlv.Columns(1).Width += CInt(averageWidth * 0.12)
-            tlv.Columns(2).Width += CInt(averageWidth * 0.18)
-            tlv.Columns(3).Width += CInt(averageWidth * 0.2)
-            tlv.Columns(4).Width += CInt(averageWidth * 0.2)
+        If gap > 40 Then
+            gap -= 40
+            tlv.Columns(0).Width += CInt(gap * 0.3)
+            tlv.Columns(1).Width += CInt(gap * 0.12)
+            tlv.Columns(2).Width += CInt(gap * 0.18)
+            tlv.Columns(3).Width += CInt(gap * 0.2)
+            tlv.Columns(4).Width += CInt(gap * 0.2)
         End If
     End Sub
     Private Sub rbFree_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbFree.CheckedChanged
@@ -952,7 +947,7 @@ NextFile:
     Private Sub Me_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         ' When this window runs past the right edge of the working area, the main window moves to
-        ' x = 27 and this window is placed just right of its bPTJ button.
+        ' x = 27 and this window is placed just right of its rbPTJ button.
         If Me.Left + Me.Width > Screen.PrimaryScreen.WorkingArea.Width Then
             Main.Left = 27
             Me.Left = Main.Left + Main.rbPTJ.Left + Main.rbPTJ.Width + 11
@@ -967,7 +962,7 @@ NextFile:
         ' Resizing a column moves the overlay button and range box back over the selected row.
         tlv_SelectedIndexChanged(tlv, New EventArgs)
     End Sub
-    Private Sub PTH_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub PTJ_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         ' The third command-line argument holds |-separated file paths after a 7-character prefix.
         If Environment.GetCommandLineArgs.Length > 2 Then AddFiles(Environment.GetCommandLineArgs(2).Substring(7).Split("|"c))
